@@ -9,6 +9,7 @@ Public Class ItemCtrlTests
     Private Const GLWarning As String = "Invalid G/L Configuration, All G/L Codes must be entered properly!"
 
     Public Sub New()
+        dsnCompType = "MySQL"
         dsnCompStr = If(Environment.GetEnvironmentVariable("ICITEMCTRL_DSN"), _
             "server=localhost;user id=icuser;password=icpass;database=icitemctrl")
         Sql("delete from ICItemCtrl")
@@ -18,7 +19,6 @@ Public Class ItemCtrlTests
 
     ' Opens the form the way the menu program does, after setting the session values.
     Private Function Open(Optional ByVal access As String = "1111") As ICItemCtrl
-        dsnCompType = "MySQL"
         sUserId = "tester"
         sAccess = access
         sCompName = "Acme"
