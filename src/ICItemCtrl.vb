@@ -115,6 +115,10 @@ Public Class ICItemCtrl
             islocked.Visible = False
 
             ctrldesc.Text = ""
+            For Each fld As Control In New Control() {opnstkdr, purccode, salecode, conscode, servcode, inactuser, _
+                inactdttm, entruser, entrdttm, updtuser, updtdttm, cancuser, cancdttm}
+                fld.Text = ""
+            Next
 
             Inactive.Checked = False
 
@@ -286,7 +290,7 @@ Public Class ICItemCtrl
 
         ctrlcode.Text = ""
 
-        mQuery = "Select max(ctrlcode) as MaxCode From ICItemCtrl "
+        mQuery = "Select max(cast(ctrlcode as unsigned)) as MaxCode From ICItemCtrl "
 
         Dim DtRead As Data.DataTable
         DtRead = getdata(dsnCompType, dsnCompStr, mQuery)
@@ -319,6 +323,7 @@ Public Class ICItemCtrl
     Private Sub cmdsav_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSav.Click
 
         misErrors = VariantType.Empty
+        mErrMessage = ""
         If misErrors <= 0 And Len(Trim(ctrldesc.Text)) <= 0 Then
             Dim result2 As VariantType = MsgBox("Descripton not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
             misErrors = misErrors + 1
@@ -367,7 +372,7 @@ Public Class ICItemCtrl
         ' example after FindNow cleared it.
         If Val(ctrlcode.Text) <= 0 Then
             ctrlcode.Text = ""
-            mQuery = "Select max(ctrlcode) as MaxCode From ICItemCtrl "
+            mQuery = "Select max(cast(ctrlcode as unsigned)) as MaxCode From ICItemCtrl "
             DtRead = getdata(dsnCompType, dsnCompStr, mQuery)
 
             If DtRead.Rows.Count >= 1 Then
@@ -401,7 +406,7 @@ Public Class ICItemCtrl
             mQuery = "Insert Into ICItemCtrl(ctrlcode,"
             mQuery = mQuery & "iscancel,cancuser,cancdttm,entruser,entrdttm) "
             mQuery = mQuery & "Values('" & Trim(SqlSafe(ctrlcode.Text)) & "',"
-            mQuery = mQuery & "0,'','','" & SqlSafe(sUserId) & "','" & Format(Now, "yyyy/MM/dd hh:mm") & "'"
+            mQuery = mQuery & "0,'','','" & SqlSafe(sUserId) & "','" & Format(Now, "yyyy/MM/dd HH:mm") & "'"
             mQuery = mQuery & ")"
             mErrMessage = exec_sql(dsnCompType, dsnCompStr, mQuery)
 
@@ -447,7 +452,7 @@ Public Class ICItemCtrl
 
             mQuery = mQuery & "updtuser='" & _
                 SqlSafe(sUserId) & "'," & _
-                "updtdttm='" & Format(Now, "yyyy/MM/dd hh:mm") & "' "
+                "updtdttm='" & Format(Now, "yyyy/MM/dd HH:mm") & "' "
 
             mQuery = mQuery & "Where ctrlcode='" & Trim(SqlSafe(ctrlcode.Text)) & "' "
 
@@ -490,8 +495,9 @@ Public Class ICItemCtrl
     End Function
 
     Private Sub FindNow()
-        ' Any search clears the current code, so the loaded record is dropped from the selection.
-        ctrlcode.Text = ""
+        ' A search clears the code only while no record is loaded, so a record being viewed or
+        ' edited keeps its code and Save still updates that row.
+        If CurRec = VariantType.Empty Then ctrlcode.Text = ""
         mFindQuery = "select ctrlcode as CtrlId,ctrldesc as Description from ICItemCtrl "
         mFindQuery += "where 1=1 "
         mFindCond = Trim(FindStr.Text)

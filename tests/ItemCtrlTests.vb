@@ -187,6 +187,12 @@ Public Class ItemCtrlTests
         frm.cmdNew.PerformClick()
         Assert.Equal("10", frm.ctrlcode.Text)
         frm.Close()
+
+        Sql("insert into ICItemCtrl (ctrlcode,ctrldesc) values ('99','Spares'),('100','Tools')")
+        frm = Open()
+        frm.cmdNew.PerformClick()
+        Assert.Equal("101", frm.ctrlcode.Text)
+        frm.Close()
     End Sub
 
     <Fact>
@@ -206,6 +212,7 @@ Public Class ItemCtrlTests
         Assert.Matches("^\d{4}/\d\d/\d\d \d\d:\d\d$", CStr(saved("entrdttm")))
         Assert.Matches("^\d{4}/\d\d/\d\d \d\d:\d\d$", CStr(saved("updtdttm")))
         Assert.Equal("01", Listed(frm))
+        Assert.Equal("01 Consulting", frm.ctrlcode.Text & " " & frm.ctrldesc.Text)
         Assert.True(frm.ctrldesc.ReadOnly)
         Assert.True(frm.cmdNew.Enabled)
         frm.Close()
@@ -251,6 +258,11 @@ Public Class ItemCtrlTests
         Assert.Contains("opnstkdr", Assert.Single(shown))
         Assert.False(frm.ctrldesc.ReadOnly)
         Assert.True(frm.cmdSav.Enabled)
+
+        ' Saved again once mended, the update runs for the row the first Save inserted.
+        frm.opnstkdr.Text = "1100"
+        Assert.Empty(Dialogs(AddressOf frm.cmdSav.PerformClick))
+        Assert.Equal("Finished goods", Assert.Single(Stored())("ctrldesc"))
         frm.Close()
     End Sub
 
@@ -270,6 +282,14 @@ Public Class ItemCtrlTests
         Assert.Equal("4200", saved("salecode"))
         Assert.Equal("tester", saved("updtuser"))
         Assert.Equal(1, Stored().Count)
+
+        ' A search while editing keeps the code, so Save still updates that row.
+        frm.cmdNext.PerformClick()
+        frm.cmdEdt.PerformClick()
+        frm.ctrldesc.Text = "Raw goods"
+        frm.FindStr.Text = "Raw"
+        Assert.Empty(Dialogs(AddressOf frm.cmdSav.PerformClick))
+        Assert.Equal("Raw goods", Assert.Single(Stored())("ctrldesc"))
         frm.Close()
     End Sub
 
