@@ -61,7 +61,7 @@ Public Class ICItemCtrl
 
 #End Region
 
-    Private Sub GLChrtcate_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub ICItemCtrl_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' The form is re-centred on the working area after every resize. For example, a 1920x1040
         ' area and a 1236x700 form give Left 342 and Top 170.
         Dim rect As Rectangle = Screen.FromControl(Me).WorkingArea
@@ -69,7 +69,7 @@ Public Class ICItemCtrl
         Me.Left = rect.Left + CInt((rect.Width / 2) - (Me.Width / 2))
     End Sub
 
-    Private Sub GLChrtcate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ICItemCtrl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strPath As String = ""
         Dim sFileName As String
 
