@@ -3,17 +3,16 @@ Imports MySql.Data.MySqlClient
 Public Class ICItemCtrl
 
     ''' <summary>
-    ''' These VariantType fields are used as plain numbers: Empty is 0 and Null is 1. AddMode 0
-    ''' means browsing and 1 means adding or editing. CurRec 0 means no record is loaded and 1 means
-    ''' one is.
+    ''' AddMode 0 means browsing and 1 means adding or editing. CurRec 0 means no record is loaded
+    ''' and 1 means one is.
     ''' </summary>
-    Private ActiInit As VariantType
-    Private CurRec As VariantType
-    Private AddMode As VariantType
-    Private misErrors As VariantType
+    Private ActiInit As Integer
+    Private CurRec As Integer
+    Private AddMode As Integer
+    Private misErrors As Integer
     Private mQuery As String
-    Private MaxCode As VariantType
-    Private CurrCode As VariantType
+    Private MaxCode As Integer
+    Private CurrCode As Integer
     Private dtFindHelpData As DataTable
     Private mFindQuery As String
     Private mFindCond As String
@@ -94,9 +93,9 @@ Public Class ICItemCtrl
         AlowPrnt = (Mid(sAccess, 4, 1) = "1")
 
 
-        ActiInit = VariantType.Empty
-        CurRec = VariantType.Empty
-        AddMode = VariantType.Empty
+        ActiInit = 0
+        CurRec = 0
+        AddMode = 0
 
         FindNow()
         ctrlcode.Text = ""
@@ -109,7 +108,7 @@ Public Class ICItemCtrl
         ' And binds tighter than Or, so this block runs in browse mode (AddMode 0), or in add mode
         ' (AddMode 1) before a record is loaded (CurRec 0), as cmdNew sets it. Edit mode never
         ' reloads here, so the values on screen are the ones being edited.
-        If AddMode = VariantType.Empty Or AddMode = VariantType.Null And CurRec = VariantType.Empty Then
+        If AddMode = 0 Or AddMode = 1 And CurRec = 0 Then
 
             isCancel.Visible = False
             islocked.Visible = False
@@ -211,7 +210,7 @@ Public Class ICItemCtrl
         optServices.Enabled = AddMode >= 1
         ' In browse mode Cntr stays enabled so the tabs can still be viewed, but every field is
         ' read-only and the lookup buttons are off.
-        If AddMode = VariantType.Empty Then
+        If AddMode = 0 Then
             Cntr.Enabled = True
             ctrlcode.ReadOnly = True
 
@@ -270,7 +269,7 @@ Public Class ICItemCtrl
         cmdRev.Enabled = False
         cmdExt.Enabled = True
 
-        If AddMode = VariantType.Empty Then
+        If AddMode = 0 Then
             cmdNew.Enabled = AlowAdd
             ' Edit needs the edit right, a loaded record, and neither the CANCELLED nor the LOCKED
             ' label showing. Those labels are set by RefrForm, so RefrForm must run before
@@ -305,8 +304,8 @@ Public Class ICItemCtrl
         ' "07" becomes "08". On an empty table Val("") is 0, giving "01".
         ctrlcode.Text = Format(Val(ctrlcode.Text) + 1, "00")
 
-        CurRec = VariantType.Empty
-        AddMode = VariantType.Null
+        CurRec = 0
+        AddMode = 1
 
         RefrForm()
         ActiForm()
@@ -314,18 +313,18 @@ Public Class ICItemCtrl
 
     Private Sub cmdEdt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdt.Click
         ' No reload happens here. Editing starts from the values already shown.
-        AddMode = VariantType.Null
-        CurRec = VariantType.Null
+        AddMode = 1
+        CurRec = 1
 
         ActiForm()
     End Sub
 
     Private Sub cmdsav_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSav.Click
 
-        misErrors = VariantType.Empty
+        misErrors = 0
         mErrMessage = ""
         If misErrors <= 0 And Len(Trim(ctrldesc.Text)) <= 0 Then
-            Dim result2 As VariantType = MsgBox("Descripton not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
+            MsgBox("Descripton not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
             misErrors = misErrors + 1
         End If
 
@@ -336,26 +335,26 @@ Public Class ICItemCtrl
 
         ElseIf optServices.Checked Then
             If misErrors <= 0 And Len(Trim(servcode.Text)) <= 0 Then
-                Dim result2 As VariantType = MsgBox("Invalid Service GL Code!", MsgBoxStyle.OkOnly, "WARNING")
+                MsgBox("Invalid Service GL Code!", MsgBoxStyle.OkOnly, "WARNING")
                 misErrors = misErrors + 1
             End If
         Else
             If misErrors <= 0 And Len(Trim(opnstkdr.Text)) <= 0 Then
-                Dim result2 As VariantType = MsgBox("Invalid G/L Configuration, All G/L Codes must be entered properly!", MsgBoxStyle.OkOnly, "WARNING")
+                MsgBox("Invalid G/L Configuration, All G/L Codes must be entered properly!", MsgBoxStyle.OkOnly, "WARNING")
                 misErrors = misErrors + 1
             End If
             If misErrors <= 0 And Len(Trim(purccode.Text)) <= 0 Then
-                Dim result3 As VariantType = MsgBox("Invalid G/L Configuration, All G/L Codes must be entered properly!", MsgBoxStyle.OkOnly, "WARNING")
+                MsgBox("Invalid G/L Configuration, All G/L Codes must be entered properly!", MsgBoxStyle.OkOnly, "WARNING")
                 misErrors = misErrors + 1
             End If
 
             If misErrors <= 0 And Len(Trim(salecode.Text)) <= 0 Then
-                Dim result3 As VariantType = MsgBox("Invalid G/L Configuration, All G/L Codes must be entered properly!", MsgBoxStyle.OkOnly, "WARNING")
+                MsgBox("Invalid G/L Configuration, All G/L Codes must be entered properly!", MsgBoxStyle.OkOnly, "WARNING")
                 misErrors = misErrors + 1
             End If
 
             If misErrors <= 0 And Len(Trim(conscode.Text)) <= 0 Then
-                Dim result3 As VariantType = MsgBox("Invalid G/L Configuration, All G/L Codes must be entered properly!", MsgBoxStyle.OkOnly, "WARNING")
+                MsgBox("Invalid G/L Configuration, All G/L Codes must be entered properly!", MsgBoxStyle.OkOnly, "WARNING")
                 misErrors = misErrors + 1
             End If
 
@@ -385,7 +384,7 @@ Public Class ICItemCtrl
         End If
 
         If misErrors <= 0 And Val(ctrlcode.Text) <= 0 Then
-            Dim resultc As VariantType = MsgBox("Code not properly generated!", MsgBoxStyle.OkOnly, "WARNING")
+            MsgBox("Code not properly generated!", MsgBoxStyle.OkOnly, "WARNING")
             misErrors = misErrors + 1
         End If
 
@@ -411,7 +410,7 @@ Public Class ICItemCtrl
             mErrMessage = exec_sql(dsnCompType, dsnCompStr, mQuery)
 
             If Len(Trim(mErrMessage)) <= 0 Then
-                CurRec = VariantType.Null
+                CurRec = 1
             Else
                 MsgBox(mErrMessage)
                 Exit Sub
@@ -465,8 +464,8 @@ Public Class ICItemCtrl
         End If
 
 
-        AddMode = VariantType.Empty
-        CurRec = VariantType.Null
+        AddMode = 0
+        CurRec = 1
 
         FindNow()
         RefrForm()
@@ -476,8 +475,8 @@ Public Class ICItemCtrl
     Private Sub cmdrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRev.Click
 
         ' Undo discards unsaved changes by dropping back to browse mode with no record selected.
-        CurRec = VariantType.Empty
-        AddMode = VariantType.Empty
+        CurRec = 0
+        AddMode = 0
         ctrlcode.Text = ""
         FindNow()
         RefrForm()
@@ -497,7 +496,7 @@ Public Class ICItemCtrl
     Private Sub FindNow()
         ' A search clears the code only while no record is loaded, so a record being viewed or
         ' edited keeps its code and Save still updates that row.
-        If CurRec = VariantType.Empty Then ctrlcode.Text = ""
+        If CurRec = 0 Then ctrlcode.Text = ""
         mFindQuery = "select ctrlcode as CtrlId,ctrldesc as Description from ICItemCtrl "
         mFindQuery += "where 1=1 "
         mFindCond = Trim(FindStr.Text)
@@ -570,8 +569,8 @@ Public Class ICItemCtrl
         End With
         If Len(Trim(ctrlcode.Text)) <> 0 Then
             ' A picked record always opens in browse mode.
-            CurRec = VariantType.Null
-            AddMode = VariantType.Empty
+            CurRec = 1
+            AddMode = 0
             RefrForm()
             ActiForm()
         End If
@@ -593,8 +592,8 @@ Public Class ICItemCtrl
         End If
 
         If Len(Trim(ctrlcode.Text)) <> 0 Then
-            CurRec = VariantType.Null
-            AddMode = VariantType.Empty
+            CurRec = 1
+            AddMode = 0
             RefrForm()
             ActiForm()
         End If
@@ -615,8 +614,8 @@ Public Class ICItemCtrl
         End If
 
         If Len(Trim(ctrlcode.Text)) <> 0 Then
-            CurRec = VariantType.Null
-            AddMode = VariantType.Empty
+            CurRec = 1
+            AddMode = 0
             RefrForm()
             ActiForm()
         End If
