@@ -38,7 +38,7 @@ Public Class ICItemCtrl
                 ' The match is on the exact type name. A subclass of TextBox with another name
                 ' keeps the default Enter handling.
                 Dim ctrlname As String = _
-                   Me.ActiveControl.GetType.Name.Trim.ToString.ToUpper
+                   Me.ActiveControl.GetType.Name.Trim.ToUpper
                 If ctrlname = "TextBox".ToUpper Then
                     SendKeys.Send("{tab}")
                     ' Returning True stops Enter from reaching the form, so it only moves focus to
@@ -76,9 +76,7 @@ Public Class ICItemCtrl
         sFileName = sFileName & ".dll"
         ' If the component file is not found, the title shows no version number.
         If System.IO.File.Exists(sComponentPath & "\" & sFileName) Then
-            Dim MyFileVersionInfo As Object
-            MyFileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(sComponentPath & "\" & sFileName)
-            strPath = MyFileVersionInfo.FileVersion.ToString()
+            strPath = System.Diagnostics.FileVersionInfo.GetVersionInfo(sComponentPath & "\" & sFileName).FileVersion
         End If
 
         Me.Text = sMenudesc & " @ " & sCompName & " (" & sUserId & ") Ver. " & strPath
@@ -507,8 +505,6 @@ Public Class ICItemCtrl
                 "and ctrldesc like '%" & SqlSafe(Trim(mFindCond)) & "%' "
         End If
         mFindQuery += "order by ctrlcode "
-
-        dtFindHelpData = New DataTable("FindHelpData")
 
         dtFindHelpData = getdata(dsnCompType, dsnCompStr, mFindQuery)
 
